@@ -331,7 +331,7 @@ Public Class FrmAlmeDex
             End If
         Next cbx
 
-        NudTxAddress.Text = addressBits
+        NudTxAddress.Value = addressBits
         MakeTxTelegram()
 
     End Sub
