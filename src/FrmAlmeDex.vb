@@ -250,7 +250,7 @@ Public Class FrmAlmeDex
                     ' This handler runs off the UI thread. The array reaches SerialPort_Read as
                     ' sender. Invoke waits until the row is added, so later bytes cannot change
                     ' the array while it is being logged.
-                    Invoke(New EventHandler(AddressOf SerialPort_Read), RxTelegram)
+                    Invoke(New EventHandler(AddressOf SerialPort_Read), RxTelegram, EventArgs.Empty)
                 End If
             End If
         End While
