@@ -41,7 +41,7 @@ Public Class SerialPortTests
             form.BtnTxTransmit.PerformClick()
             Bench.Pump(Function() bench.ReceivedBytes().Length = 4)
             Assert.Equal(New Byte() {&H4, &H45, &H83, &HC2}, bench.ReceivedBytes())
-            Assert.Equal({"TX", "04-45-83-C2", "S (5)", "3"}, Row(form, 0))
+            Assert.Equal({"TX", "04-45-83-C2", "S (5)", "3"}, TopRow(form))
 
             form.Close()
             Assert.False(form.SerialPort.IsOpen)
@@ -60,7 +60,7 @@ Public Class SerialPortTests
 
             bench.Send(&H24, &H45, &H83, &HE2)
             Assert.True(Bench.Pump(Function() form.DgvAlmeDex.Rows.Count = 1))
-            Assert.Equal({"RX", "24-45-83-E2", "S (5)", "3"}, Row(form, 0))
+            Assert.Equal({"RX", "24-45-83-E2", "S (5)", "3"}, TopRow(form))
             Assert.Equal(Color.LightGreen, form.DgvAlmeDex.Rows(0).Cells(0).Style.BackColor)
             Assert.Equal("RX (telegram from Device to PC)", form.GbxRx.Text)
             Assert.Equal({"S", "5", "3", "1"}, {form.TxtDeviceType.Text, form.TxtRxDeviceAddress.Text, form.TxtRxData.Text, form.TxtRxSubAddress.Text})
@@ -68,7 +68,7 @@ Public Class SerialPortTests
 
             bench.Send(&H6, &H4A, &H87, &HC0)
             Assert.True(Bench.Pump(Function() form.DgvAlmeDex.Rows.Count = 2))
-            Assert.Equal({"RX", "06-4A-87-C0", "IO (10)", "7"}, Row(form, 0))
+            Assert.Equal({"RX", "06-4A-87-C0", "IO (10)", "7"}, TopRow(form))
             Assert.Equal(Color.Pink, form.DgvAlmeDex.Rows(0).Cells(0).Style.BackColor)
             Assert.Equal("Telegram from PC, not captured by a device !", form.DgvAlmeDex.Rows(0).Cells(0).ToolTipText)
             Assert.Equal("RX (telegram from PC, not captured by a device !)", form.GbxRx.Text)
@@ -82,7 +82,7 @@ Public Class SerialPortTests
             Assert.False(Bench.Pump(Function() form.DgvAlmeDex.Rows.Count = 3, 0.5))
             bench.Send(&H45, &HE2)
             Assert.True(Bench.Pump(Function() form.DgvAlmeDex.Rows.Count = 3))
-            Assert.Equal({"RX", "24-45-83-E2", "S (5)", "3"}, Row(form, 0))
+            Assert.Equal({"RX", "24-45-83-E2", "S (5)", "3"}, TopRow(form))
 
             form.BtnClearTelegramList.PerformClick()
             Assert.Equal(0, form.DgvAlmeDex.Rows.Count)
@@ -105,8 +105,8 @@ Public Class SerialPortTests
         End Using
     End Sub
 
-    Private Shared Function Row(form As FrmAlmeDex, index As Integer) As String()
-        Return form.DgvAlmeDex.Rows(index).Cells.Cast(Of DataGridViewCell)().Take(4).Select(Function(cell) CStr(cell.Value)).ToArray()
+    Private Shared Function TopRow(form As FrmAlmeDex) As String()
+        Return form.DgvAlmeDex.Rows(0).Cells.Cast(Of DataGridViewCell)().Take(4).Select(Function(cell) CStr(cell.Value)).ToArray()
     End Function
 
 End Class
