@@ -123,6 +123,7 @@ Namespace Global.System.IO.Ports
         Public Function ReadExisting() As String
             SyncLock received
                 Dim existing As String = Text.Encoding.ASCII.GetString(received.ToArray())
+                received.Clear()
                 Return existing
             End SyncLock
         End Function
