@@ -247,10 +247,11 @@ Public Class FrmAlmeDex
 
                 'Display received telegram in the data grid
                 If InvokeRequired Then
-                    ' This handler runs off the UI thread. The array reaches SerialPort_Read as
-                    ' sender. Invoke waits until the row is added, so later bytes cannot change
-                    ' the array while it is being logged.
-                    Invoke(New EventHandler(AddressOf SerialPort_Read), RxTelegram, EventArgs.Empty)
+                    ' This handler runs off the UI thread. A copy of the array reaches
+                    ' SerialPort_Read as sender, so later bytes cannot change it while it waits to
+                    ' be logged. BeginInvoke does not wait for the UI thread, which may be closing
+                    ' the port and so waiting for this handler to return.
+                    BeginInvoke(New EventHandler(AddressOf SerialPort_Read), RxTelegram.Clone(), EventArgs.Empty)
                 End If
             End If
         End While

@@ -19,6 +19,7 @@ Namespace Global.System.IO.Ports
         Private streamEntry As String
         Private opened As Boolean
         Private ReadOnly received As New Queue(Of Byte)
+        Private ReadOnly raising As New Object
 
         Public Event DataReceived(sender As Object, e As SerialDataReceivedEventArgs)
 
@@ -71,11 +72,12 @@ Namespace Global.System.IO.Ports
         End Sub
 
         ''' <summary>
-        ''' Does not wait for the reader thread: its DataReceived handler may be waiting for the
-        ''' thread that closes the port.
+        ''' Waits, as the Windows port does, until a DataReceived handler that is running has returned.
         ''' </summary>
         Public Sub Close()
-            opened = False
+            SyncLock raising
+                opened = False
+            End SyncLock
         End Sub
 
         ''' <summary>
@@ -96,7 +98,9 @@ Namespace Global.System.IO.Ports
                             received.Enqueue(buffer(index))
                         Next
                     End SyncLock
-                    RaiseEvent DataReceived(Me, New SerialDataReceivedEventArgs())
+                    SyncLock raising
+                        RaiseEvent DataReceived(Me, New SerialDataReceivedEventArgs())
+                    End SyncLock
                 Loop
             Catch ex As IOException
             End Try

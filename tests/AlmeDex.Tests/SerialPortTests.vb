@@ -90,6 +90,20 @@ Public Class SerialPortTests
             Assert.Equal({"", "", "", "", ""}, {form.TxtRxDeviceAddress.Text, form.TxtRxData.Text, form.TxtRxSubAddress.Text, form.TxtRxChecksum.Text, form.TxtRxTelegram.Text})
             Assert.Equal(SystemColors.Control, form.TxtRxChecksum.BackColor)
             Assert.All({form.CbxRxDataBit0, form.CbxRxDataBit1, form.CbxRxDataBit2}, Sub(cbx) Assert.False(cbx.Checked))
+
+            ' Deactivated while telegrams are on their way to the window: the click returns (a
+            ' watchdog interrupts it after 5 s) and each telegram is still logged as it came.
+            bench.Send(&H24, &H45, &H83, &HE2, &H6, &H4A, &H87, &HC0)
+            Threading.Thread.Sleep(500)
+            Dim window As Threading.Thread = Threading.Thread.CurrentThread
+            Dim hang As Exception
+            Using watchdog As New Threading.Timer(Sub(state) window.Interrupt(), Nothing, 5000, Threading.Timeout.Infinite)
+                hang = Record.Exception(Sub() form.TspBtnSerialPortState.PerformClick())
+            End Using
+            Assert.True(Bench.Pump(Function() form.DgvAlmeDex.Rows.Count = 2))
+            Assert.Null(hang)
+            Assert.Equal({"06-4A-87-C0", "24-45-83-E2"}, form.DgvAlmeDex.Rows.Cast(Of DataGridViewRow)().Select(Function(row) CStr(row.Cells(1).Value)))
+            Assert.Equal("DEACTIVATED", form.TspBtnSerialPortState.Text)
         End Using
     End Sub
 
