@@ -119,11 +119,11 @@ Public Class FrmAlmeDex
     End Sub
 
     ''' <summary>
-    ''' Handles the Click event of the TspBtnSerialPort control.
+    ''' Handles the Click event of the TspBtnSerialPortState control.
     ''' </summary>
     ''' <param name="sender">The source of the event.</param>
     ''' <param name="e">The <see cref="EventArgs"/> instance containing the event data.</param>
-    Private Sub TspBtnSerialPort_Click(sender As Object, e As EventArgs) Handles TspBtnSerialPortState.Click
+    Private Sub TspBtnSerialPortState_Click(sender As Object, e As EventArgs) Handles TspBtnSerialPortState.Click
 
         'Serial port is in deactivated state
         If Not serialPortActivated Then
@@ -321,7 +321,7 @@ Public Class FrmAlmeDex
     ''' Bound to Click, not CheckedChanged, so setting Checked from the NUD handlers does not call
     ''' back here. CInt(cbx.Text) relies on each checkbox's Text being its bit number.
     ''' </summary>
-    Private Sub CbxTxAddressBit_CheckedChanged(sender As Object, e As EventArgs) Handles CbxTxAddressBit0.Click, CbxTxAddressBit1.Click, CbxTxAddressBit2.Click, CbxTxAddressBit3.Click, CbxTxAddressBit4.Click, CbxTxAddressBit5.Click
+    Private Sub CbxTxAddressBit_Click(sender As Object, e As EventArgs) Handles CbxTxAddressBit0.Click, CbxTxAddressBit1.Click, CbxTxAddressBit2.Click, CbxTxAddressBit3.Click, CbxTxAddressBit4.Click, CbxTxAddressBit5.Click
 
         Dim addressBits As Byte = 0
 
@@ -357,7 +357,7 @@ Public Class FrmAlmeDex
 
     End Sub
 
-    Private Sub CbxTxDataBit_CheckedChanged(sender As Object, e As EventArgs) Handles CbxTxDataBit0.Click, CbxTxDataBit1.Click, CbxTxDataBit2.Click, CbxTxDataBit3.Click, CbxTxDataBit4.Click, CbxTxDataBit5.Click
+    Private Sub CbxTxDataBit_Click(sender As Object, e As EventArgs) Handles CbxTxDataBit0.Click, CbxTxDataBit1.Click, CbxTxDataBit2.Click, CbxTxDataBit3.Click, CbxTxDataBit4.Click, CbxTxDataBit5.Click
 
         Dim dataBits As Byte = 0
 
