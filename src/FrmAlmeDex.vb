@@ -437,15 +437,15 @@ Public Class FrmAlmeDex
             'Extract elements from telegram
             Dim txtTlg As String() = CStr(DgvAlmeDex.SelectedRows(0).Cells(1).Value).Split("-")
             Dim pcs As UInt16
-            Dim checksum As Byte
+            Dim data As Byte
             Dim verif As Byte = 0
 
             'Convert telegram into PCS and data
             pcs = (Convert.ToInt16(txtTlg(0), 16) << 5) And &H3E0S 'Bits 6 to 10
             pcs = pcs + (Convert.ToInt16(txtTlg(1), 16) And &H1FS)
-            ' checksum holds the six data bits of byte 2, not byte 3. Shifting it right by one
-            ' gives data bits 1 to 5, shown as the subaddress. Example: data 3 gives subaddress 1.
-            checksum = Convert.ToByte(txtTlg(2), 16) And &H3FS
+            ' The six data bits of byte 2. Shifting them right by one gives data bits 1 to 5, shown
+            ' as the subaddress. Example: data 3 gives subaddress 1.
+            data = Convert.ToByte(txtTlg(2), 16) And &H3FS
 
             'Display RX group name
             If (Convert.ToInt16(txtTlg(0), 16) And &H20S) = 0 Then
@@ -476,12 +476,12 @@ Public Class FrmAlmeDex
             'Device address
             TxtRxDeviceAddress.Text = (pcs And &H3FS).ToString
             'Extract and display data
-            TxtRxData.Text = checksum.ToString
+            TxtRxData.Text = data.ToString
             'Extract and display subaddress
-            TxtRxSubAddress.Text = (checksum >> 1).ToString
+            TxtRxSubAddress.Text = (data >> 1).ToString
             'Display data bits
             For bit As Integer = 0 To 5
-                Dim cbxValue As Byte = checksum And CInt(2 ^ bit)
+                Dim cbxValue As Byte = data And CInt(2 ^ bit)
                 For Each cbx As CheckBox In cbxRxBits
                     If CInt(cbx.Text) = bit Then
                         If cbxValue = 0 Then
