@@ -43,7 +43,7 @@ Public Class FrmAlmeDex
         NudTxAddress.Value = 0
 
         'Fill in types of devices
-        For Each dev As Device In [Enum].GetValues(GetType(Device)).Cast(Of Device)().ToList()
+        For Each dev As Device In [Enum].GetValues(GetType(Device))
             If dev <> Device.CAT Then   'don't add CAT
                 CbxTxDeviceType.Items.Add(dev.ToString)
                 If CbxTxDeviceType.Text = "" Then
@@ -388,7 +388,7 @@ Public Class FrmAlmeDex
 
         Dim pcs As UInt16
         Dim data As Byte
-        Dim dev As New Device
+        Dim dev As Device
         'Telegram
         Dim telegram As String = tlg(0).ToString("X2") & "-" & tlg(1).ToString("X2") & "-" & tlg(2).ToString("X2") & "-" & tlg(3).ToString("X2")
 
